@@ -1,0 +1,52 @@
+Partial Public Class [Global]
+	Inherits System.Web.HttpApplication
+
+#Region " Component Designer Generated Code "
+
+	''' <summary>
+	''' ASP.NET may create several instances of this class, so this constructor can run more than
+	''' once; keep one-time setup in Application_Start.
+	''' </summary>
+	Public Sub New()
+		MyBase.New()
+
+		'This call is required by the Component Designer.
+		InitializeComponent()
+
+		'Add any initialization after the InitializeComponent() call
+	End Sub
+
+#End Region
+
+	Public Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the application is started
+	End Sub
+
+	Public Sub Session_Start(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the session is started
+	End Sub
+
+	Public Sub Application_BeginRequest(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires at the beginning of each request
+	End Sub
+
+	Public Sub Application_AuthenticateRequest(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires upon attempting to authenticate the use
+	End Sub
+
+	Public Sub Application_Error(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when an error occurs
+	End Sub
+
+	''' <summary>
+	''' Raised only when session state is kept in process.
+	''' </summary>
+	Public Sub Session_End(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the session ends
+	End Sub
+
+	Public Sub Application_End(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the application ends
+	End Sub
+
+End Class
