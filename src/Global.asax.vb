@@ -16,6 +16,11 @@ Partial Public Class [Global]
 		'Add any initialization after the InitializeComponent() call
 	End Sub
 
+	'Required by the Component Designer
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+
+	End Sub
+
 #End Region
 
 	Public Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
