@@ -29,7 +29,7 @@ Public Class WebForm1
 
 	End Sub
 
-	Private Sub butPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub butPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPlay.Click
 		Dim sb As String
 
 		sb = "<bgsound src='test.wav' id='bgsTest' loop='1'>"

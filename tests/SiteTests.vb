@@ -16,4 +16,20 @@ Public Class SiteTests
 		Assert.Contains("name=""butPlay"" value=""Play""", body)
 		Assert.Equal(HttpStatusCode.OK, (Await Client.GetAsync("test.wav")).StatusCode)
 	End Function
+
+	<Fact>
+	Public Async Function ClickingPlayPlaysTheClipAgain() As Task
+		Dim page = Await Client.GetStringAsync("WebForm1.aspx")
+		Dim fields = Regex.Matches(page, "type=""hidden"" name=""(\w+)"" id=""\w+"" value=""([^""]*)""").
+			ToDictionary(Function(m) m.Groups(1).Value, Function(m) m.Groups(2).Value)
+		Dim noClick = Await PostBack(fields)
+		fields("butPlay") = "Play"
+		Assert.Equal(1, SoundTags(Await PostBack(fields)))
+		Assert.Equal(0, SoundTags(noClick))
+	End Function
+
+	Private Shared Async Function PostBack(fields As Dictionary(Of String, String)) As Task(Of String)
+		Dim answer = Await Client.PostAsync("WebForm1.aspx", New FormUrlEncodedContent(fields))
+		Return Await answer.Content.ReadAsStringAsync()
+	End Function
 End Class
