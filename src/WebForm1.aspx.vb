@@ -19,21 +19,15 @@ Public Class WebForm1
 	Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		'Put user code to initialize the page here
 		If Not (IsPostBack) Then
-			Dim sb As String
-
-			sb = "<bgsound src='test.wav' id='bgsTest' loop='1'>"
 			' Written during Load, so it appears ahead of the page markup; loop='1' plays the clip
 			' once.
-			Response.Write(sb)
+			Response.Write("<bgsound src='test.wav' id='bgsTest' loop='1'>")
 		End If
 
 	End Sub
 
 	Private Sub butPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPlay.Click
-		Dim sb As String
-
-		sb = "<bgsound src='test.wav' id='bgsTest' loop='1'>"
-		Response.Write(sb)
+		Response.Write("<bgsound src='test.wav' id='bgsTest' loop='1'>")
 	End Sub
 
 End Class
